@@ -312,7 +312,8 @@ Partial Public Class hosts_host_aspx
         Me.DownloadDocumentButton = anchor
         anchor.ID = "DownloadDocumentButton"
         anchor.HRef = "#"
-        AddHandler anchor.ServerClick, AddressOf Me.DownloadDocument
+        ' DownloadDocument takes no arguments; under Option Strict On a lambda adapts it to EventHandler.
+        AddHandler anchor.ServerClick, Sub(sender As Object, e As EventArgs) Me.DownloadDocument()
         Me.__PageInspector_SetTraceData(New Object() {anchor, Nothing, 73824, 92, False})
         Return anchor
     End Function
