@@ -33,8 +33,8 @@ Partial Class hosts_host
 
             End If
 
-            GridSetting.LoadGridSettings("HostDocuments", Session("ScreenResolution"), RadGrid1)
-            GridSetting.LoadGridSettings("HostExternalLinks", Session("ScreenResolution"), RadGrid2)
+            GridSetting.LoadGridSettings("HostFolderDocuments", Session("ScreenResolution"), RadGrid1)
+            GridSetting.LoadGridSettings("HostFolderExternalLinks", Session("ScreenResolution"), RadGrid2)
 
             PopulateFields()
 
