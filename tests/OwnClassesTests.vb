@@ -79,6 +79,18 @@ Public Class OwnClassesTests
         Assert.Equal("110", otherRows.Rows(0)("PasswordID").ToString())
     End Sub
 
+    <Fact>
+    Public Sub GridSettingsZeroTurnsPagingOffAndNoneSavedLeavesTheGridAsBuilt()
+        Dim grid As New Telerik.Web.UI.RadGrid With {.AllowPaging = True, .PageSize = 25}
+        GridSetting.LoadGridSettings("HostFolderDocuments", "1920x1080", grid)
+        Assert.True(grid.AllowPaging)
+        Assert.Equal(25, grid.PageSize)
+
+        GridSetting.SaveGridSettings("HostFolderDocuments", "1920x1080", grid, 0)
+        GridSetting.LoadGridSettings("HostFolderDocuments", "1920x1080", grid)
+        Assert.False(grid.AllowPaging)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         HttpContext.Current = Nothing
         Directory.Delete(Folder, True)
