@@ -40,7 +40,7 @@ Namespace Passwordstate
 
         ''' <summary>True for an HTML file (.htm, .html).</summary>
         Public Shared Function CheckIfHTMLTypeFile(FileName As String) As Boolean
-            Dim extension As String = IO.Path.GetExtension(Convert.ToString(FileName)).ToLowerInvariant()
+            Dim extension As String = IO.Path.GetExtension(If(FileName, "")).ToLowerInvariant()
             Return extension = ".htm" OrElse extension = ".html"
         End Function
 
@@ -50,7 +50,7 @@ Namespace Passwordstate
 
         ''' <summary>The documents grid's icon for a file: /images/filetypes/&lt;extension&gt;.png for the known extensions, else generic.png.</summary>
         Public Shared Function ReturnFileTypeImage(FileName As String) As String
-            Dim extension As String = IO.Path.GetExtension(Convert.ToString(FileName)).TrimStart("."c).ToLowerInvariant()
+            Dim extension As String = IO.Path.GetExtension(If(FileName, "")).TrimStart("."c).ToLowerInvariant()
             Select Case extension
                 Case "txt", "htm", "html", "pdf", "doc", "docx", "xls", "xlsx", "csv", "xml", "zip", "png", "jpg", "gif"
                     Return "/images/filetypes/" & extension & ".png"

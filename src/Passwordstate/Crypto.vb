@@ -31,7 +31,7 @@ Namespace Passwordstate
                 algorithm.GenerateIV()
                 Using encryptor As ICryptoTransform = algorithm.CreateEncryptor(), output As New IO.MemoryStream
                     output.Write(algorithm.IV, 0, algorithm.IV.Length)
-                    Dim plain As Byte() = Encoding.UTF8.GetBytes(Convert.ToString(PlainText))
+                    Dim plain As Byte() = Encoding.UTF8.GetBytes(If(PlainText, ""))
                     Dim cipher As Byte() = encryptor.TransformFinalBlock(plain, 0, plain.Length)
                     output.Write(cipher, 0, cipher.Length)
                     Return output.ToArray()

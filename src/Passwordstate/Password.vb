@@ -43,7 +43,7 @@ Namespace Passwordstate
         Public Shared Sub CheckOutPassword(PasswordID As String, PasswordListID As String, CheckInHour As String, CheckInMin As String, LinkID As String)
             Dim hours As Integer = CInt(Val(CheckInHour))
             Dim minutes As Integer = CInt(Val(CheckInMin))
-            Dim link As String = Convert.ToString(LinkID)
+            Dim link As String = If(LinkID, "")
             Db.Execute("UPDATE Passwords SET CheckOutUserID = ?, CheckOutUntil = ? WHERE PasswordID = ? OR (? <> '' AND LinkID = ?)",
                        Db.CurrentUserID(), Db.Stamp(DateTime.Now.AddHours(hours).AddMinutes(minutes)), PasswordID, link, link)
             Audit.AddHostAuditing("Password Checked Out", "Checked out to " & Db.CurrentUserID() & " for " & hours & " hour(s) " & minutes & " minute(s).",

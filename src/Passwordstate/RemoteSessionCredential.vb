@@ -73,7 +73,7 @@ Namespace Passwordstate
         Private Shared Function Finish(sql As String, HostID As String, OnlyPasswordID As Boolean, PasswordID As String, BrowserBased As Boolean, SQLServer As Boolean) As DataTable
             Dim table As DataTable
             If OnlyPasswordID Then
-                table = Db.Query(sql & " AND COALESCE(CAST(p.PasswordID AS TEXT), '') = ? ORDER BY PasswordList, UserName", HostID, Convert.ToString(PasswordID).Trim())
+                table = Db.Query(sql & " AND COALESCE(CAST(p.PasswordID AS TEXT), '') = ? ORDER BY PasswordList, UserName", HostID, If(PasswordID, "").Trim())
             Else
                 table = Db.Query(sql & " ORDER BY PasswordList, UserName", HostID)
             End If

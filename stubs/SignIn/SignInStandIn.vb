@@ -20,8 +20,8 @@ Public Class SignInStandIn
     End Property
 
     Public Sub ProcessRequest(context As HttpContext) Implements IHttpHandler.ProcessRequest
-        Dim userName As String = Convert.ToString(context.Request("user")).Trim()
-        Dim returnUrl As String = Convert.ToString(context.Request("ReturnUrl"))
+        Dim userName As String = If(context.Request("user"), "").Trim()
+        Dim returnUrl As String = If(context.Request("ReturnUrl"), "")
         ' Only a path of this site, so the stand-in cannot send anyone elsewhere.
         If Not returnUrl.StartsWith("/") OrElse returnUrl.StartsWith("//") OrElse returnUrl.StartsWith("/\") Then returnUrl = "/"
 
