@@ -363,6 +363,9 @@ Partial Class hosts_host
 
         Dim PasswordIDCredential As String = Credentials.SelectedValue
 
+        ' On the first load nothing chosen means no credentials: the launchers stay as the listing left them.
+        If PasswordIDCredential = "" And Not IsPostBack Then Exit Sub
+
         '' reset the Button Settings ... due to an AJAX postback
         CredentialsCheckedOutAlert.Visible = False
         RemoteSessionButton.Enabled = True
@@ -408,6 +411,9 @@ Partial Class hosts_host
     Sub QueryIfSQLPasswordCheckedOut()
 
         Dim PasswordIDCredential As String = SQLCredentials.SelectedValue
+
+        ' On the first load nothing chosen means no credentials (or the AD account item): the launcher stays as the listing left it.
+        If PasswordIDCredential = "" And Not IsPostBack Then Exit Sub
 
         '' reset the Button Settings ... due to an AJAX postback
         SQLCredentialsCheckedOutAlert.Visible = False

@@ -38,9 +38,10 @@ Namespace Passwordstate
 
         ''' <summary>
         ''' Checks the password (and the passwords sharing its LinkID) out to the signed-in user
-        ''' until now plus CheckInHour hours and CheckInMin minutes, and audits it.
+        ''' until now plus CheckInHour hours and CheckInMin minutes, and audits it. No PasswordID: nothing.
         ''' </summary>
         Public Shared Sub CheckOutPassword(PasswordID As String, PasswordListID As String, CheckInHour As String, CheckInMin As String, LinkID As String)
+            If String.IsNullOrEmpty(PasswordID) Then Return ' no password (the logged in AD account item): nothing to check out
             Dim hours As Integer = CInt(Val(CheckInHour))
             Dim minutes As Integer = CInt(Val(CheckInMin))
             Dim link As String = If(LinkID, "")
