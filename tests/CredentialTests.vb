@@ -8,13 +8,13 @@ Public Class CredentialTests
 
     Public Sub New(host As HostFixture)
         Me.Host = host
-        Sql("INSERT OR REPLACE INTO Users (UserID, FirstName, Surname) VALUES ('t2alice', 'Alice', 'T2'), ('t2bob', 'Bob', 'T2')",
+        Host.Sql("INSERT OR REPLACE INTO Users (UserID, FirstName, Surname) VALUES ('t2alice', 'Alice', 'T2'), ('t2bob', 'Bob', 'T2')",
             "INSERT OR REPLACE INTO Users (UserID, RSLMatchingPasswords) VALUES ('t2carol', 'False')")
     End Sub
 
     <Fact>
     Public Sub LinkedCredentialsListedWithTooltipsIconsAndPrompt()
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, RemoteConnectionPortNumber) VALUES (2001, 't2-lin01', 'SSH', 22)",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, RemoteConnectionPortNumber) VALUES (2001, 't2-lin01', 'SSH', 22)",
             "INSERT OR REPLACE INTO PasswordLists (PasswordListID, PasswordList, TreePath) VALUES (2001, 'T2 Linux', 'T2Infra')",
             "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, Title, UserName, Description, AccountType, ImageFileName, HostName) VALUES " &
             "(2001, 2001, 'Root', 'root', 'Root login', 'Linux', 'linux.png', ''), (2002, 2001, 'Deploy', 'deploy', '', '', '', ''), " &
@@ -39,7 +39,7 @@ Public Class CredentialTests
     <Fact>
     Public Sub MatchingLocalAccountsFilteredByConnectionType()
         ' An SSH host that is also a SQL Server: both lists fall back to its local accounts.
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType) VALUES " &
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType) VALUES " &
             "(2002, 't2-lin02', 'SSH', 'SQL Server'), (2003, 't2-tv01', 'Teamviewer', ''), (2004, 't2-rdp01', 'RDP', '')",
             "INSERT OR REPLACE INTO PasswordLists (PasswordListID, PasswordList) VALUES (2002, 'T2 Local')",
             "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, UserName, AccountType, HostName) VALUES " &
@@ -67,7 +67,7 @@ Public Class CredentialTests
 
     <Fact>
     Public Sub NoCredentialsShowPlaceholderAndDisableLaunchers()
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType) VALUES (2005, 't2-vnc01', 'VNC', ''), (2006, 't2-ssh06', 'SSH', 'SQL Server')",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType) VALUES (2005, 't2-vnc01', 'VNC', ''), (2006, 't2-ssh06', 'SSH', 'SQL Server')",
             "INSERT OR REPLACE INTO PasswordLists (PasswordListID, PasswordList) VALUES (2003, 'T2 Local5')",
             "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, UserName, AccountType, HostName) VALUES (2041, 2003, 'w', 'Windows', 't2-vnc01')")
 
@@ -91,7 +91,7 @@ Public Class CredentialTests
 
     <Fact>
     Public Sub SQLCredentialsListedWithLoggedInADAccountItem()
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType, SQLInstanceName, DatabasePortNumber) VALUES (2007, 't2-sql01', 'RDP', 'SQL Server', 'INST', 14330)",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType, SQLInstanceName, DatabasePortNumber) VALUES (2007, 't2-sql01', 'RDP', 'SQL Server', 'INST', 14330)",
             "INSERT OR REPLACE INTO PasswordLists (PasswordListID, PasswordList, TreePath) VALUES (2004, 'T2 SQL', 'T2DB')",
             "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, Title, UserName, AccountType, ImageFileName) VALUES " &
             "(2051, 2004, 'SQL login', 'sqluser', 'SQL Server', 'mssql.gif'), (2052, 2004, 'RDP login', 'rdpuser', 'Windows', '')",
@@ -145,7 +145,7 @@ Public Class CredentialTests
     End Sub
 
     Private Sub SeedCheckOutHost()
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType) VALUES (2008, 't2-sql02', 'RDP', 'SQL Server')",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType) VALUES (2008, 't2-sql02', 'RDP', 'SQL Server')",
             "INSERT OR REPLACE INTO PasswordLists (PasswordListID, PasswordList, RequiresCheckOut) VALUES (2005, 'T2 Vault', 'True'), (2006, 'T2 Open', 'False')",
             "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, UserName, AccountType, CheckOutUserID, CheckOutUntil) VALUES " &
             "(2061, 2005, 'bobs', 'Windows', 't2bob', '2099-12-31 23:59:59'), (2062, 2005, 'mine', 'Windows', 't2alice', '2099-12-31 23:59:59'), " &
@@ -179,10 +179,4 @@ Public Class CredentialTests
         Dim link As IElement = b.Document.GetElementById(id)
         Return link.HasAttribute("href") AndAlso Not link.ClassList.Contains("stLink2_Disabled")
     End Function
-
-    Private Sub Sql(ParamArray statements() As String)
-        For Each statement As String In statements
-            Host.Execute(statement)
-        Next
-    End Sub
 End Class

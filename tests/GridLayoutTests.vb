@@ -13,87 +13,87 @@ Public Class GridLayoutTests
 
     <Fact>
     Public Sub ExternalLinksGridShowsLinksWithTheirMenuRules()
-        AddHost(3101, 0)
-        AddHost(3102, 3101)
+        Host.AddHost(3101, 0)
+        Host.AddHost(3102, 3101)
         AddLink(3101, 3101, "https://t3.example/b", "Bravo")
         AddLink(3102, 3101, "https://t3.example/a", "Alpha")
         AddLink(3103, 3102, "https://t3.example/r", "Remote")
-        AddUser("t3links", "", DocFeature)
-        AddUser("t3linksnf", "")
-        AddUser("t3linksim", "ImpersonatingUser = 'True'", DocFeature)
+        Host.AddUser("t3links", "", DocFeature)
+        Host.AddUser("t3linksnf", "")
+        Host.AddUser("t3linksim", "ImpersonatingUser = 'True'", DocFeature)
 
         Dim b As Browser = New Browser(Host, "t3links").OpenHost(3101)
-        Assert.Equal({"https://t3.example/a|Alpha", "https://t3.example/b|Bravo"}, Rows(b, "RadGrid2").Select(Function(r) r(0) & "|" & r(1)))
-        Assert.Equal("Delete|Edit Properties", EnabledItems(b, "RadGrid2$r0$RadMenu2"))
-        Assert.Equal("", EnabledItems(New Browser(Host, "t3linksnf").OpenHost(3101), "RadGrid2$r0$RadMenu2"))
-        Assert.Equal("", EnabledItems(New Browser(Host, "t3linksim").OpenHost(3101), "RadGrid2$r0$RadMenu2"))
-        Assert.Equal("", EnabledItems(New Browser(Host, "t3links").OpenHost(3102), "RadGrid2$r0$RadMenu2"))
+        Assert.Equal({"https://t3.example/a|Alpha", "https://t3.example/b|Bravo"}, b.Rows("RadGrid2").Select(Function(r) r(0) & "|" & r(1)))
+        Assert.Equal("Delete|Edit Properties", b.EnabledItems("RadGrid2$r0$RadMenu2"))
+        Assert.Equal("", New Browser(Host, "t3linksnf").OpenHost(3101).EnabledItems("RadGrid2$r0$RadMenu2"))
+        Assert.Equal("", New Browser(Host, "t3linksim").OpenHost(3101).EnabledItems("RadGrid2$r0$RadMenu2"))
+        Assert.Equal("", New Browser(Host, "t3links").OpenHost(3102).EnabledItems("RadGrid2$r0$RadMenu2"))
     End Sub
 
     <Fact>
     Public Sub ExternalLinkDeleteAndEditProperties()
-        AddHost(3110, 0)
+        Host.AddHost(3110, 0)
         AddLink(3110, 3110, "https://t3.example/keep", "Keep")
         AddLink(3111, 3110, "https://t3.example/gone", "Gone")
-        AddUser("t3linkedit", "", DocFeature)
+        Host.AddUser("t3linkedit", "", DocFeature)
 
         Dim b As Browser = New Browser(Host, "t3linkedit").OpenHost(3110)
-        ClickMenu(b, 3111, "Delete")
-        Assert.Equal({"Keep"}, Rows(b, "RadGrid2").Select(Function(r) r(1)))
+        b.ClickMenu(3111, "Delete")
+        Assert.Equal({"Keep"}, b.Rows("RadGrid2").Select(Function(r) r(1)))
         Assert.Equal(0L, Host.Execute("SELECT COUNT(*) FROM ExternalLinks WHERE LinkID = 3111"))
 
-        ClickMenu(b, 3110, "Edit Properties")
-        Assert.Contains("top.openMyRadWindow('/hosts/externallinks/edithostlink.aspx', 600, 410);", StartupScripts(b))
+        b.ClickMenu(3110, "Edit Properties")
+        Assert.Contains("top.openMyRadWindow('/hosts/externallinks/edithostlink.aspx', 600, 410);", b.StartupScripts())
     End Sub
 
     <Fact>
     Public Sub DocumentsPageSizeIsSavedPerUserAndAppliedOnTheNextVisit()
-        AddHost(3120, 0)
+        Host.AddHost(3120, 0)
         For i As Integer = 0 To 11
             Host.Execute("INSERT OR REPLACE INTO Documents (DocumentID, HostID, DocumentName) VALUES (?, 3120, ?)", 3120 + i, "d" & i.ToString("00") & ".txt")
         Next
-        AddUser("t3layout", "ScreenResolution = '1280x720'")
-        AddUser("t3layoutb", "")
+        Host.AddUser("t3layout", "ScreenResolution = '1280x720'")
+        Host.AddUser("t3layoutb", "")
 
         Dim b As Browser = New Browser(Host, "t3layout").OpenHost(3120)
-        Assert.Equal(10, Rows(b, "RadGrid1").Count)
+        Assert.Equal(10, b.Rows("RadGrid1").Count)
         b.PostBack("GridActionsComboBox", "", "GridActionsComboBox", "20")
         Assert.Equal(20L, SavedPageSize("t3layout", "HostFolderDocuments", "1280x720"))
-        Assert.Equal(12, Rows(b, "RadGrid1").Count)
-        Assert.Contains("displayPopupMessage('Grid Settings Successfully Saved.');", StartupScripts(b))
+        Assert.Equal(12, b.Rows("RadGrid1").Count)
+        Assert.Contains("displayPopupMessage('Grid Settings Successfully Saved.');", b.StartupScripts())
 
-        Assert.Equal(12, Rows(b.OpenHost(3120), "RadGrid1").Count)
+        Assert.Equal(12, b.OpenHost(3120).Rows("RadGrid1").Count)
         ' "Save" keeps the page size the grid has, here the one loaded from the saved settings.
         Host.Execute("DELETE FROM GridSettings WHERE UserID = 't3layout'")
         b.PostBack("GridActionsComboBox", "", "GridActionsComboBox", "Save")
         Assert.Equal(20L, SavedPageSize("t3layout", "HostFolderDocuments", "1280x720"))
 
-        Assert.Equal(10, Rows(New Browser(Host, "t3layoutb").OpenHost(3120), "RadGrid1").Count)
+        Assert.Equal(10, New Browser(Host, "t3layoutb").OpenHost(3120).Rows("RadGrid1").Count)
     End Sub
 
     <Fact>
     Public Sub LinksShowAllRowsIsSavedAndAppliedOnTheNextVisit()
-        AddHost(3130, 0)
+        Host.AddHost(3130, 0)
         For i As Integer = 0 To 11
             AddLink(3130 + i, 3130, "https://t3.example/" & i, "L" & i.ToString("00"))
         Next
-        AddUser("t3layoutl", "")
+        Host.AddUser("t3layoutl", "")
 
         Dim b As Browser = New Browser(Host, "t3layoutl").OpenHost(3130)
-        Assert.Equal(10, Rows(b, "RadGrid2").Count)
+        Assert.Equal(10, b.Rows("RadGrid2").Count)
         b.PostBack("GridActionsComboBox2", "", "GridActionsComboBox2", "0")
         Assert.Equal(0L, SavedPageSize("t3layoutl", "HostFolderExternalLinks", "1920x1080"))
-        Assert.Equal(12, Rows(b, "RadGrid2").Count)
-        Assert.Contains("displayPopupMessage('Grid Settings Successfully Saved.');", StartupScripts(b))
-        Assert.Equal(12, Rows(b.OpenHost(3130), "RadGrid2").Count)
+        Assert.Equal(12, b.Rows("RadGrid2").Count)
+        Assert.Contains("displayPopupMessage('Grid Settings Successfully Saved.');", b.StartupScripts())
+        Assert.Equal(12, b.OpenHost(3130).Rows("RadGrid2").Count)
         ' The documents grid keeps its own setting.
         Assert.Null(SavedPageSize("t3layoutl", "HostFolderDocuments", "1920x1080"))
     End Sub
 
     <Fact>
     Public Sub EditHostRedirectsToTheHostEditPage()
-        AddHost(3140, 0)
-        AddUser("t3edithost", "")
+        Host.AddHost(3140, 0)
+        Host.AddUser("t3edithost", "")
 
         Dim b As Browser = New Browser(Host, "t3edithost").OpenHost(3140)
         b.PostBack("EditHostButton", "")
@@ -102,59 +102,25 @@ Public Class GridLayoutTests
 
     <Fact>
     Public Sub RefreshRebindsBothGrids()
-        AddHost(3150, 0)
-        AddUser("t3refresh", "")
+        Host.AddHost(3150, 0)
+        Host.AddUser("t3refresh", "")
 
         Dim b As Browser = New Browser(Host, "t3refresh").OpenHost(3150)
-        Assert.Empty(Rows(b, "RadGrid1"))
+        Assert.Empty(b.Rows("RadGrid1"))
         Host.Execute("INSERT OR REPLACE INTO Documents (DocumentID, HostID, DocumentName) VALUES (3150, 3150, 'late.txt')")
         AddLink(3150, 3150, "https://t3.example/late", "Late")
         b.PostBack("RadAjaxManager1", "Refresh")
-        Assert.Equal("late.txt", Rows(b, "RadGrid1").Single()(0))
-        Assert.Equal("Late", Rows(b, "RadGrid2").Single()(1))
+        Assert.Equal("late.txt", b.Rows("RadGrid1").Single()(0))
+        Assert.Equal("Late", b.Rows("RadGrid2").Single()(1))
     End Sub
 
     ' --- helpers ---
-
-    Private Sub AddHost(id As Integer, siteID As Integer)
-        Host.Execute("INSERT OR REPLACE INTO Hosts (HostID, HostName, SiteID, RemoteConnectionType) VALUES (?, ?, ?, 'RDP')", id, "t3host" & id, siteID)
-    End Sub
 
     Private Sub AddLink(id As Integer, hostID As Integer, url As String, description As String)
         Host.Execute("INSERT OR REPLACE INTO ExternalLinks (LinkID, HostID, URL, Description) VALUES (?, ?, ?, ?)", id, hostID, url, description)
     End Sub
 
-    Private Sub AddUser(name As String, settings As String, ParamArray features() As String)
-        Host.Execute("INSERT OR REPLACE INTO Users (UserID) VALUES (?)", name)
-        If settings <> "" Then Host.Execute("UPDATE Users SET " & settings & " WHERE UserID = ?", name)
-        For Each feature As String In features
-            Host.Execute("INSERT OR REPLACE INTO FeaturePermissions (UserID, Feature) VALUES (?, ?)", name, feature)
-        Next
-    End Sub
-
     Private Function SavedPageSize(user As String, grid As String, resolution As String) As Object
         Return Host.Execute("SELECT PageSize FROM GridSettings WHERE UserID = ? AND GridName = ? AND ScreenResolution = ?", user, grid, resolution)
-    End Function
-
-    ' The data rows' cells after the Actions cell.
-    Private Shared Function Rows(b As Browser, grid As String) As List(Of String())
-        Return b.Document.QuerySelectorAll("#" & grid & "_ctl00 > tbody > tr.rgRow, #" & grid & "_ctl00 > tbody > tr.rgAltRow").
-            Select(Function(r) r.Children.Skip(1).Select(Function(c) c.TextContent.Trim()).ToArray()).ToList()
-    End Function
-
-    Private Shared Function EnabledItems(b As Browser, menu As String) As String
-        Return String.Join("|", b.Document.QuerySelectorAll("div[data-rm-uid='" & menu & "'] .rmGroup a.rmLink").
-            Where(Function(a) a.GetAttribute("data-disabled") Is Nothing).Select(Function(a) a.GetAttribute("data-text")))
-    End Function
-
-    Private Shared Sub ClickMenu(b As Browser, id As Integer, text As String)
-        Dim item As IElement = b.Document.QuerySelectorAll("a.rmLink[data-arg]").
-            First(Function(a) a.GetAttribute("data-text") = text AndAlso a.GetAttribute("data-value").StartsWith(id & "¿"))
-        b.PostBack(item.Closest("[data-rm-uid]").GetAttribute("data-rm-uid"), item.GetAttribute("data-arg"))
-    End Sub
-
-    Private Shared Function StartupScripts(b As Browser) As String
-        Return String.Join(vbLf, b.Document.QuerySelectorAll("form script:not([src])").Select(Function(s) s.TextContent).
-            Where(Function(s) Not s.Contains("function ")))
     End Function
 End Class

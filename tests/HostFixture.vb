@@ -54,6 +54,25 @@ Public Class HostFixture
         End Using
     End Function
 
+    Public Sub Sql(ParamArray statements() As String)
+        For Each statement As String In statements
+            Execute(statement)
+        Next
+    End Sub
+
+    Public Sub AddHost(id As Integer, siteID As Integer)
+        Execute("INSERT OR REPLACE INTO Hosts (HostID, HostName, SiteID, RemoteConnectionType) VALUES (?, ?, ?, 'RDP')", id, "host" & id, siteID)
+    End Sub
+
+    ' A user with settings ("Column = 'value', ...") and feature permissions.
+    Public Sub AddUser(name As String, settings As String, ParamArray features() As String)
+        Execute("INSERT OR REPLACE INTO Users (UserID) VALUES (?)", name)
+        If settings <> "" Then Execute("UPDATE Users SET " & settings & " WHERE UserID = ?", name)
+        For Each feature As String In features
+            Execute("INSERT OR REPLACE INTO FeaturePermissions (UserID, Feature) VALUES (?, ?)", name, feature)
+        Next
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Process.Start("kill", "-TERM -- -" & Server.Id).WaitForExit()
         Server.WaitForExit(10000)
@@ -120,6 +139,31 @@ Public Class Browser
     ' The name of the first form field whose name ends with the control's ID.
     Public Function FieldName(id As String) As String
         Return Document.QuerySelectorAll("[name]").Select(Function(e) e.GetAttribute("name")).First(Function(n) n = id OrElse n.EndsWith("$" & id))
+    End Function
+
+    ' The data rows' cells of a grid, after the Actions cell.
+    Public Function Rows(grid As String) As List(Of String())
+        Return Document.QuerySelectorAll("#" & grid & "_ctl00 > tbody > tr.rgRow, #" & grid & "_ctl00 > tbody > tr.rgAltRow").
+            Select(Function(r) r.Children.Skip(1).Select(Function(c) c.TextContent.Trim()).ToArray()).ToList()
+    End Function
+
+    ' The enabled items of a row's menu, joined by "|".
+    Public Function EnabledItems(menu As String) As String
+        Return String.Join("|", Document.QuerySelectorAll("div[data-rm-uid='" & menu & "'] .rmGroup a.rmLink").
+            Where(Function(a) a.GetAttribute("data-disabled") Is Nothing).Select(Function(a) a.GetAttribute("data-text")))
+    End Function
+
+    ' Clicks the menu item of the row whose value starts with the record's ID, as the menu's script posts it back.
+    Public Sub ClickMenu(id As Integer, text As String)
+        Dim item As AngleSharp.Dom.IElement = Document.QuerySelectorAll("a.rmLink[data-arg]").
+            First(Function(a) a.GetAttribute("data-text") = text AndAlso a.GetAttribute("data-value").StartsWith(id & "¿"))
+        PostBack(item.Closest("[data-rm-uid]").GetAttribute("data-rm-uid"), item.GetAttribute("data-arg"))
+    End Sub
+
+    ' The startup scripts the code registered (inline scripts after the grids).
+    Public Function StartupScripts() As String
+        Return String.Join(vbLf, Document.QuerySelectorAll("form script:not([src])").Select(Function(s) s.TextContent).
+            Where(Function(s) Not s.Contains("function ")))
     End Function
 
     Private Function Take(message As HttpResponseMessage) As Browser

@@ -16,7 +16,7 @@ Public Class LaunchTests
 
     <Fact>
     Public Sub ClientLaunchAuditsChecksOutAndOpensConnection()
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, RemoteConnectionType, RemoteConnectionPortNumber, RemoteConnectionParameters) VALUES (2101, 't2-web01', 'T2 Web', 'RDP', 3389, '/admin')",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, RemoteConnectionType, RemoteConnectionPortNumber, RemoteConnectionParameters) VALUES (2101, 't2-web01', 'T2 Web', 'RDP', 3389, '/admin')",
             "INSERT OR REPLACE INTO PasswordLists (PasswordListID, PasswordList, RequiresCheckOut, CheckInHour, CheckInMin) VALUES (2101, 'T2 Vault6', 'True', 1, 15), (2102, 'T2 Plain6', 'False', 1, 0)",
             "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, UserName, AccountType) VALUES (2101, 2101, 'corp\t2admin', 'Windows'), (2102, 2102, 'other', 'Windows')",
             "INSERT OR REPLACE INTO HostCredentials (HostCredentialID, HostID, PasswordID) VALUES (2101, 2101, 2101), (2102, 2101, 2102)")
@@ -31,7 +31,7 @@ Public Class LaunchTests
 
     <Fact>
     Public Sub BrowserLaunchOpensTabWithEncryptedValuesAndRecords()
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, RemoteConnectionType, RemoteConnectionPortNumber, SessionRecording) VALUES (2111, 't2-br01', 'T2 Browser', 'RDP', 3390, 'True')",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, RemoteConnectionType, RemoteConnectionPortNumber, SessionRecording) VALUES (2111, 't2-br01', 'T2 Browser', 'RDP', 3390, 'True')",
             "INSERT OR REPLACE INTO PasswordLists (PasswordListID, PasswordList) VALUES (2111, 'T2 Plain7')",
             "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, UserName, AccountType) VALUES (2111, 2111, 'br user', 'Windows')",
             "INSERT OR REPLACE INTO HostCredentials (HostCredentialID, HostID, PasswordID) VALUES (2111, 2111, 2111)")
@@ -49,7 +49,7 @@ Public Class LaunchTests
 
     <Fact>
     Public Sub SQLLaunchWithNamedCredentialAndWithLoggedInADAccount()
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType, SQLInstanceName, DatabasePortNumber) VALUES (2121, 't2-sql21', 'RDP', 'SQL Server', 'INST', 14330)",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType, SQLInstanceName, DatabasePortNumber) VALUES (2121, 't2-sql21', 'RDP', 'SQL Server', 'INST', 14330)",
             "INSERT OR REPLACE INTO PasswordLists (PasswordListID, PasswordList, RequiresCheckOut) VALUES (2121, 'T2 SQLVault', 'True')",
             "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, UserName, AccountType) VALUES (2121, 2121, 'sqlu', 'SQL Server')",
             "INSERT OR REPLACE INTO HostCredentials (HostCredentialID, HostID, PasswordID, SQLServer) VALUES (2121, 2121, 2121, 'True'), (2122, 2121, NULL, 'True')")
@@ -70,7 +70,7 @@ Public Class LaunchTests
 
     <Fact>
     Public Sub ManualLaunchClientAndBrowserFromHostRecord()
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, HostType, RemoteConnectionType, RemoteConnectionPortNumber, RemoteConnectionParameters) VALUES (2131, 't2-lin31', 'T2 Linux box', 'Linux', 'SSH', 2222, '-v')",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, HostType, RemoteConnectionType, RemoteConnectionPortNumber, RemoteConnectionParameters) VALUES (2131, 't2-lin31', 'T2 Linux box', 'Linux', 'SSH', 2222, '-v')",
             "INSERT OR REPLACE INTO Hosts (HostID, HostName, HostType, RemoteConnectionType, RemoteConnectionPortNumber) VALUES (2132, 't2-win32', 'Windows', 'RDP', 3389)")
         Dim b As Browser = New Browser(Host, "t2dave").OpenHost(2131)
 
@@ -83,7 +83,7 @@ Public Class LaunchTests
 
     <Fact>
     Public Sub ManualSQLLaunchWithInstanceAndPort()
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, RemoteConnectionType, RemoteConnectionPortNumber, DatabaseServerType, SQLInstanceName, DatabasePortNumber) VALUES (2141, 't2-sql41', 'T2 DB', 'RDP', 3389, 'SQL Server', 'INST', 14330)",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, RemoteConnectionType, RemoteConnectionPortNumber, DatabaseServerType, SQLInstanceName, DatabasePortNumber) VALUES (2141, 't2-sql41', 'T2 DB', 'RDP', 3389, 'SQL Server', 'INST', 14330)",
             "INSERT OR REPLACE INTO HostCredentials (HostCredentialID, HostID, PasswordID, SQLServer) VALUES (2141, 2141, NULL, 'True')")
         Dim b As Browser = New Browser(Host, "t2dave").OpenHost(2141)
 
@@ -94,7 +94,7 @@ Public Class LaunchTests
 
     <Fact>
     Public Sub NoCredentialChosenOrReasonMissingLaunchesNothing()
-        Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType) VALUES (2151, 't2-rs51', 'RDP', 'SQL Server')",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType) VALUES (2151, 't2-rs51', 'RDP', 'SQL Server')",
             "INSERT OR REPLACE INTO PasswordLists (PasswordListID, PasswordList, ProvideAccessReason) VALUES (2151, 'T2 Reason', 'True')",
             "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, UserName, AccountType) VALUES (2151, 2151, 'ru1', 'Windows'), (2152, 2151, 'ru2', 'Windows'), (2153, 2151, 'rsql', 'SQL Server')",
             "INSERT OR REPLACE INTO HostCredentials (HostCredentialID, HostID, PasswordID, SQLServer) VALUES (2151, 2151, 2151, 'False'), (2152, 2151, 2152, 'False'), (2153, 2151, 2153, 'True'), (2154, 2151, NULL, 'True')")
@@ -140,10 +140,4 @@ Public Class LaunchTests
             End Using
         End Using
     End Function
-
-    Private Sub Sql(ParamArray statements() As String)
-        For Each statement As String In statements
-            Host.Execute(statement)
-        Next
-    End Sub
 End Class
