@@ -173,49 +173,6 @@ Namespace ASP
         End Sub
 
         <DebuggerNonUserCode()>
-        Private Sub __BuildControl__control241(ByVal __ctrl As GridGroupingSettings)
-            __ctrl.CaseSensitive = False
-        End Sub
-
-        <DebuggerNonUserCode()>
-        Private Sub __BuildControl__control243(ByVal __ctrl As GridSelecting)
-            __ctrl.AllowRowSelect = False
-        End Sub
-
-        <DebuggerNonUserCode()>
-        Private Sub __BuildControl__control244(ByVal __ctrl As GridResizing)
-            __ctrl.AllowResizeToFit = True
-            __ctrl.AllowColumnResize = True
-            __ctrl.AllowRowResize = False
-            __ctrl.ResizeGridOnColumnResize = False
-            __ctrl.ClipCellContentOnResize = False
-            __ctrl.EnableRealTimeResize = False
-        End Sub
-
-        <DebuggerNonUserCode()>
-        Private Sub __BuildControl__control242(ByVal __ctrl As GridClientSettings)
-            __ctrl.AllowColumnsReorder = True
-            __ctrl.ReorderColumnsOnClient = False
-            __ctrl.ColumnsReorderMethod = GridClientSettings.GridColumnsReorderMethod.Reorder
-            __ctrl.EnableRowHoverStyle = True
-            __BuildControl__control243(__ctrl.Selecting)
-            __BuildControl__control244(__ctrl.Resizing)
-        End Sub
-
-        <DebuggerNonUserCode()>
-        Private Sub __BuildControl__control246(ByVal __ctrl As AnimationSettings)
-            __ctrl.Type = AnimationType.OutQuint
-            __ctrl.Duration = 200
-        End Sub
-
-        <DebuggerNonUserCode()>
-        Private Sub __BuildControl__control245(ByVal __ctrl As GridFilterMenu)
-            __ctrl.Skin = "Metro"
-            __ctrl.EnableTheming = True
-            __BuildControl__control246(__ctrl.CollapseAnimation)
-        End Sub
-
-        <DebuggerNonUserCode()>
         Private Function __BuildControlRadGrid2() As RadGrid
             Dim grid As New RadGrid()
             ' The field is set first, so the code-behind's Handles RadGrid2.* handlers are wired
@@ -232,9 +189,10 @@ Namespace ASP
             grid.ShowStatusBar = True
             grid.EnableLinqExpressions = False
             __BuildControl__control220(grid.MasterTableView)
-            __BuildControl__control241(grid.GroupingSettings)
-            __BuildControl__control242(grid.ClientSettings)
-            __BuildControl__control245(grid.FilterMenu)
+            ' Its grouping, client and filter menu settings are RadGrid1's, built by the same builders.
+            __BuildControl__control144(grid.GroupingSettings)
+            __BuildControl__control145(grid.ClientSettings)
+            __BuildControl__control148(grid.FilterMenu)
             Me.__PageInspector_SetTraceData(New Object() {grid, Nothing, 64036, 6711, False})
             Return grid
         End Function
