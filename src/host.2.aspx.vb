@@ -179,7 +179,8 @@ Partial Class hosts_host
     ''' <summary>
     ''' This is the fallback for QueryRemoteSessionCredentials. It lists local-account credentials
     ''' matching the host and drops account types that cannot serve the current connection type.
-    ''' When no rows come back at all, it handles the placeholder and disabled buttons itself.
+    ''' When no rows come back, or none is left after the filters, it handles the placeholder and
+    ''' disabled buttons itself.
     ''' </summary>
     Public Sub QueryLocalAccountCredentials()
         Dim CredentialCount As Integer = 0
@@ -200,51 +201,7 @@ Partial Class hosts_host
         Dim zeroResultsItem As Telerik.Web.UI.RadComboBoxItem
         Dim credentialItem As Telerik.Web.UI.RadComboBoxItem
 
-        If LinkedCredentialCount = 0 Then
-            'Handling No Credentials/Matching Password Record Found
-
-            zeroResultsItem = New RadComboBoxItem
-            zeroResultsItem.Text = "-- No Linked Credentials Found --"
-            zeroResultsItem.Value = ""
-            Credentials.Items.Insert(CredentialCount, zeroResultsItem)
-
-            RemoteSessionButton.Enabled = False
-            RemoteSessionButton.OnClientClick = Nothing
-            RemoteSessionButton.CssClass = "stLink2_Disabled"
-            RemoteSessionButton.ToolTip = "No matching credentials found for this host record."
-
-            BrowserRemoteSessionButton.Enabled = False
-            BrowserRemoteSessionButton.OnClientClick = Nothing
-            BrowserRemoteSessionButton.CssClass = "stLink2_Disabled"
-            BrowserRemoteSessionButton.ToolTip = "No matching credentials found for this host record."
-
-            RemoteConnectionTypeText = RemoteConnectionType.Text
-            Select Case RemoteConnectionTypeText
-                Case "RDP"
-                    LaunchImage.Src = "/images/rsl_rdp_bw.png"
-                    BrowserLaunchImage.Src = "/images/rsl_rdp_bw.png"
-                    CredentialsNodeImage.ImageUrl = "/images/rsl_rdp.png"
-                    LinkedCredentialsLabel.Text = "RDP Linked Credential(s)"
-                Case "SSH"
-                    LaunchImage.Src = "/images/rsl_putty_bw.png"
-                    BrowserLaunchImage.Src = "/images/rsl_putty_bw.png"
-                    CredentialsNodeImage.ImageUrl = "/images/rsl_putty.png"
-                    LinkedCredentialsLabel.Text = "SSH Linked Credential(s)"
-                Case "Teamviewer"
-                    LaunchImage.Src = "/images/rsl_teamviewer_bw.png"
-                    CredentialsNodeImage.ImageUrl = "/images/rsl_teamviewer.png"
-                    LinkedCredentialsLabel.Text = "Teamviewer Linked Credential(s)"
-                Case "Telnet"
-                    LaunchImage.Src = "/images/rsl_putty_bw.png"
-                    CredentialsNodeImage.ImageUrl = "/images/rsl_putty.png"
-                    LinkedCredentialsLabel.Text = "Telnet Linked Credential(s)"
-                Case "VNC"
-                    CredentialsNodeImage.ImageUrl = "/images/rsl_vnc.png"
-                    LaunchImage.Src = "/images/rsl_vnc_bw.png"
-                    LinkedCredentialsLabel.Text = "VNC Linked Credential(s)"
-            End Select
-
-        Else
+        If LinkedCredentialCount <> 0 Then
             For Each CredentialRow As DataRow In CredentialsDT.Rows
 
                 RemoteConnectionTypeText = RemoteConnectionType.Text
@@ -327,6 +284,52 @@ Partial Class hosts_host
                 ' exclude every row after it.
                 IncludeCredential = True
             Next
+        End If
+
+        ' No rows came back, or the filters above dropped every one of them.
+        If CredentialCount = 0 Then
+            'Handling No Credentials/Matching Password Record Found
+
+            zeroResultsItem = New RadComboBoxItem
+            zeroResultsItem.Text = "-- No Linked Credentials Found --"
+            zeroResultsItem.Value = ""
+            Credentials.Items.Insert(CredentialCount, zeroResultsItem)
+
+            RemoteSessionButton.Enabled = False
+            RemoteSessionButton.OnClientClick = Nothing
+            RemoteSessionButton.CssClass = "stLink2_Disabled"
+            RemoteSessionButton.ToolTip = "No matching credentials found for this host record."
+
+            BrowserRemoteSessionButton.Enabled = False
+            BrowserRemoteSessionButton.OnClientClick = Nothing
+            BrowserRemoteSessionButton.CssClass = "stLink2_Disabled"
+            BrowserRemoteSessionButton.ToolTip = "No matching credentials found for this host record."
+
+            RemoteConnectionTypeText = RemoteConnectionType.Text
+            Select Case RemoteConnectionTypeText
+                Case "RDP"
+                    LaunchImage.Src = "/images/rsl_rdp_bw.png"
+                    BrowserLaunchImage.Src = "/images/rsl_rdp_bw.png"
+                    CredentialsNodeImage.ImageUrl = "/images/rsl_rdp.png"
+                    LinkedCredentialsLabel.Text = "RDP Linked Credential(s)"
+                Case "SSH"
+                    LaunchImage.Src = "/images/rsl_putty_bw.png"
+                    BrowserLaunchImage.Src = "/images/rsl_putty_bw.png"
+                    CredentialsNodeImage.ImageUrl = "/images/rsl_putty.png"
+                    LinkedCredentialsLabel.Text = "SSH Linked Credential(s)"
+                Case "Teamviewer"
+                    LaunchImage.Src = "/images/rsl_teamviewer_bw.png"
+                    CredentialsNodeImage.ImageUrl = "/images/rsl_teamviewer.png"
+                    LinkedCredentialsLabel.Text = "Teamviewer Linked Credential(s)"
+                Case "Telnet"
+                    LaunchImage.Src = "/images/rsl_putty_bw.png"
+                    CredentialsNodeImage.ImageUrl = "/images/rsl_putty.png"
+                    LinkedCredentialsLabel.Text = "Telnet Linked Credential(s)"
+                Case "VNC"
+                    CredentialsNodeImage.ImageUrl = "/images/rsl_vnc.png"
+                    LaunchImage.Src = "/images/rsl_vnc_bw.png"
+                    LinkedCredentialsLabel.Text = "VNC Linked Credential(s)"
+            End Select
         End If
 
         CredentialsDT.Dispose()

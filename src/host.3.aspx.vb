@@ -76,7 +76,7 @@ Partial Class hosts_host
                 Else
                     VirtualMachine.Text = "Yes"
                     If r("VirtualMachineType").ToString <> "" Then
-                        VirtualMachineType.Text = r("VirtualMachineType")
+                        VirtualMachineType.Text = HttpUtility.HtmlEncode(r("VirtualMachineType").ToString())
                     Else
                         VirtualMachineType.Text = "Not Applicable"
                     End If
@@ -142,7 +142,7 @@ Partial Class hosts_host
 
             For Each r As DataRow In SitesDataTable.Rows
                 If r("SiteID").ToString() = Session("SiteID") Then
-                    SiteLocation.Text = r("SiteLocation").ToString()
+                    SiteLocation.Text = HttpUtility.HtmlEncode(r("SiteLocation").ToString())
                 End If
             Next
 
@@ -216,7 +216,7 @@ Partial Class hosts_host
 
     End Sub
 
-    Private Sub RadGrid2_Init(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadGrid1.Init
+    Private Sub RadGrid2_Init(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadGrid2.Init
 
         Dim FilterMenu As GridFilterMenu = RadGrid2.FilterMenu
 

@@ -366,6 +366,8 @@ Partial Class hosts_host
                     'First make sure no other user has checked out the password
                     If Session("CheckOutUserID") <> "" Then
                         If Session("CheckOutUserID").ToString.ToLower <> Session("UserID") Then
+                            CredentialsCheckedOutAlert.Visible = True
+                            Exit Sub
                         End If
                     Else
                         Passwordstate.Password.CheckOutPassword(PasswordID, Session("PasswordListID"), Session("CheckInHour"), Session("CheckInMin"), Session("LinkID"))

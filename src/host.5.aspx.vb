@@ -59,11 +59,12 @@ Partial Public Class hosts_host
             LaunchURL = sqlCredentialRow("LaunchURL").ToString
 
             ' A checkout is made only when the credential requires one and nobody holds it yet. If
-            ' it is already checked out, no new checkout is made.
+            ' another user holds it, nothing is audited or launched.
             If Session("SQLRequiresCheckOut") = "True" Then
                 If Session("SQLCheckOutUserID") <> "" Then
                     If Session("SQLCheckOutUserID").ToString.ToLower() <> Session("UserID") Then
-                        ' can't do anything, this shouldn't ever happen though
+                        SQLCredentialsCheckedOutAlert.Visible = True
+                        Exit Sub
                     End If
                 Else
                     Passwordstate.Password.CheckOutPassword(PasswordID, Session("SQLPasswordListID"), Session("SQLCheckInHour"), Session("SQLCheckInMin"), Session("SQLLinkID"))
@@ -177,9 +178,9 @@ Partial Public Class hosts_host
         End If
         queryTable.Dispose()
 
-        ' HostName and Title are URL-encoded here. The whole query string is then escaped again
-        ' for the JavaScript literal.
-        Dim url As String = "HostID=" & HostID & "&HostName=" & HttpContext.Current.Server.UrlEncode(HostName) & "&RemoteConnectionType=" & RemoteConnectionType & "&RemoteConnectionPortNumber=" & RemoteConnectionPortNumber & "&RemoteConnectionParameters=" & RemoteConnectionParameters & "&Title=" & HttpContext.Current.Server.UrlEncode(HostTitle) & "&BrowserBased=" & BrowserBased.ToString & "&FileTransfer=" & fileTransfer
+        ' HostName, the parameters and Title are URL-encoded here. The whole query string is then
+        ' escaped again for the JavaScript literal.
+        Dim url As String = "HostID=" & HostID & "&HostName=" & HttpContext.Current.Server.UrlEncode(HostName) & "&RemoteConnectionType=" & RemoteConnectionType & "&RemoteConnectionPortNumber=" & RemoteConnectionPortNumber & "&RemoteConnectionParameters=" & HttpContext.Current.Server.UrlEncode(RemoteConnectionParameters) & "&Title=" & HttpContext.Current.Server.UrlEncode(HostTitle) & "&BrowserBased=" & BrowserBased.ToString & "&FileTransfer=" & fileTransfer
         Dim openWindow = "OpenManualRemoteSession('" & HttpUtility.JavaScriptStringEncode(url) & "');"
 
         ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", openWindow.ToString(), True)
@@ -244,7 +245,7 @@ Partial Public Class hosts_host
 
         ' HostName is URL-encoded after the instance and port are appended, so "\" and "," become
         ' %5C and %2C in the query string.
-        Dim url As String = "HostID=" & HostID & "&HostName=" & HttpContext.Current.Server.UrlEncode(HostName) & "&RemoteConnectionType=" & RemoteConnectionType & "&RemoteConnectionPortNumber=" & RemoteConnectionPortNumber & "&RemoteConnectionParameters=" & RemoteConnectionParameters & "&Title=" & HttpContext.Current.Server.UrlEncode(HostTitle)
+        Dim url As String = "HostID=" & HostID & "&HostName=" & HttpContext.Current.Server.UrlEncode(HostName) & "&RemoteConnectionType=" & RemoteConnectionType & "&RemoteConnectionPortNumber=" & RemoteConnectionPortNumber & "&RemoteConnectionParameters=" & HttpContext.Current.Server.UrlEncode(RemoteConnectionParameters) & "&Title=" & HttpContext.Current.Server.UrlEncode(HostTitle)
         Dim openWindow = "OpenManualRemoteSessionSQL('" & HttpUtility.JavaScriptStringEncode(url) & "');"
 
         ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", openWindow.ToString(), True)

@@ -114,18 +114,18 @@ Partial Class hosts_host
                     Case Is = "VNC"
                         LaunchImage.Src = "/images/rsl_vnc_bw.png"
                 End Select
+            End If
 
-                If ManualRemoteSessionButton_Enabled = "False" Then
-                    ManualLaunchImage.Src = "/images/rsl_manual_bw.png"
-                End If
+            If ManualRemoteSessionButton_Enabled = "False" Then
+                ManualLaunchImage.Src = "/images/rsl_manual_bw.png"
+            End If
 
-                If RemoteSessionSQLButton_Enabled = "False" Then
-                    SQLLaunchImage.Src = "/images/rsl_sql_bw.png"
-                End If
+            If RemoteSessionSQLButton_Enabled = "False" Then
+                SQLLaunchImage.Src = "/images/rsl_sql_bw.png"
+            End If
 
-                If ManualRemoteSessionSQLButton_Enabled = "False" Then
-                    SQLManualLaunchImage.Src = "/images/rsl_sql_bw.png"
-                End If
+            If ManualRemoteSessionSQLButton_Enabled = "False" Then
+                SQLManualLaunchImage.Src = "/images/rsl_sql_bw.png"
             End If
 
             BrowserRemoteSessionButton_Enabled = BrowserRemoteSessionButton.Enabled.ToString
@@ -458,27 +458,30 @@ Partial Class hosts_host
         Dim err As String = ""
 
         sqlConnection = New OleDbConnection("Provider=SQLNCLI11;" & ConfigurationManager.ConnectionStrings("PasswordstateConnectionString").ConnectionString)
-        sqlConnection.Open()
+        Try
+            sqlConnection.Open()
 
-        strSQL = "Select COUNT(*) As TotalSessions FROM [Auditing] WHERE (Activity = 'Remote Session Connection') AND (HostID = ?)"
+            strSQL = "Select COUNT(*) As TotalSessions FROM [Auditing] WHERE (Activity = 'Remote Session Connection') AND (HostID = ?)"
 
-        sqlCmd = New OleDbCommand(strSQL, sqlConnection)
-        sqlCmd.Parameters.AddWithValue("HostID", Session("HostID"))
-        sqlReader = sqlCmd.ExecuteReader()
+            sqlCmd = New OleDbCommand(strSQL, sqlConnection)
+            sqlCmd.Parameters.AddWithValue("HostID", Session("HostID"))
+            sqlReader = sqlCmd.ExecuteReader()
 
-        If sqlReader.HasRows Then
+            If sqlReader.HasRows Then
 
-            While sqlReader.Read
-                TotalSessions.Text = sqlReader("TotalSessions")
-            End While
+                While sqlReader.Read
+                    TotalSessions.Text = sqlReader("TotalSessions")
+                End While
 
-        Else
-            TotalSessions.Text = "0"
-        End If
+            Else
+                TotalSessions.Text = "0"
+            End If
 
-        sqlReader.Dispose()
-        sqlCmd.Dispose()
-        sqlConnection.Dispose()
+        Finally
+            If sqlReader IsNot Nothing Then sqlReader.Dispose()
+            If sqlCmd IsNot Nothing Then sqlCmd.Dispose()
+            sqlConnection.Dispose()
+        End Try
 
     End Sub
 

@@ -67,9 +67,9 @@ Public Class CredentialTests
 
     <Fact>
     Public Sub NoCredentialsShowPlaceholderAndDisableLaunchers()
-        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType) VALUES (2005, 't2-vnc01', 'VNC', ''), (2006, 't2-ssh06', 'SSH', 'SQL Server')",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, RemoteConnectionType, DatabaseServerType) VALUES (2005, 't2-vnc01', 'VNC', ''), (2006, 't2-ssh06', 'SSH', 'SQL Server'), (2009, 't2-tv09', 'Teamviewer', '')",
             "INSERT OR REPLACE INTO PasswordLists (PasswordListID, PasswordList) VALUES (2003, 'T2 Local5')",
-            "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, UserName, AccountType, HostName) VALUES (2041, 2003, 'w', 'Windows', 't2-vnc01')")
+            "INSERT OR REPLACE INTO Passwords (PasswordID, PasswordListID, UserName, AccountType, HostName) VALUES (2041, 2003, 'w', 'Windows', 't2-vnc01'), (2042, 2003, 'w', 'Windows', 't2-tv09')")
 
         ' Matching local accounts are not looked for when the user's RSLMatchingPasswords is off.
         Dim b As Browser = New Browser(Host, "t2carol").OpenHost(2005)
@@ -87,6 +87,12 @@ Public Class CredentialTests
         Next
         Assert.True(Enabled(b, "ManualRemoteSessionButton"))
         Assert.Equal("/images/rsl_putty_bw.png", b.Document.GetElementById("BrowserLaunchImage").GetAttribute("src"))
+
+        ' Found, but the account-type filters drop every one: the same placeholder and disabled launchers.
+        b.OpenHost(2009)
+        Assert.Equal({"-- No Linked Credentials Found --"}, Texts(b, "Credentials"))
+        Assert.False(Enabled(b, "RemoteSessionButton"))
+        Assert.Equal("/images/rsl_teamviewer_bw.png", b.Document.GetElementById("LaunchImage").GetAttribute("src"))
     End Sub
 
     <Fact>

@@ -11,7 +11,7 @@ Public Class LaunchTests
 
     Public Sub New(host As HostFixture)
         Me.Host = host
-        Host.Execute("INSERT OR REPLACE INTO Users (UserID, FirstName, Surname) VALUES ('t2dave', 'Dave', 'T2')")
+        Host.Execute("INSERT OR REPLACE INTO Users (UserID, FirstName, Surname) VALUES ('t2dave', 'Dave', 'T2'), ('t2erin', 'Erin', 'T2')")
     End Sub
 
     <Fact>
@@ -27,6 +27,13 @@ Public Class LaunchTests
         Assert.Equal("openConnection('rsl://rdp/?host=t2-web01&port=3389&user=corp%5Ct2admin&pid=2101&hid=2101&params=%2Fadmin');", Startup(b))
         Assert.Equal(1L, Host.Execute("SELECT COUNT(*) FROM [Auditing] WHERE Activity = 'Remote Session Connection' AND HostID = 2101 AND PasswordID = 2101 AND UserID = 't2dave'"))
         Assert.Equal("t2dave", Host.Execute("SELECT CheckOutUserID FROM Passwords WHERE PasswordID = 2101"))
+
+        ' Checked out to another user now: no session, no audit, the alert instead.
+        b = New Browser(Host, "t2erin").OpenHost(2101)
+        b.PostBack("RemoteSessionButton", "", b.FieldName("Credentials"), "2101")
+        Assert.Equal("", Startup(b))
+        Assert.NotNull(b.Document.GetElementById("CredentialsCheckedOutAlert"))
+        Assert.Equal(0L, Host.Execute("SELECT COUNT(*) FROM [Auditing] WHERE HostID = 2101 AND UserID = 't2erin'"))
     End Sub
 
     <Fact>
@@ -60,6 +67,11 @@ Public Class LaunchTests
         Assert.Equal("openConnection('rsl://sql/?host=t2-sql21%5CINST%2C14330&port=14330&user=sqlu&pid=2121&hid=2121&params=');", Startup(b))
         Assert.Equal("t2dave", Host.Execute("SELECT CheckOutUserID FROM Passwords WHERE PasswordID = 2121"))
 
+        Dim other As Browser = New Browser(Host, "t2erin").OpenHost(2121)
+        other.PostBack("RemoteSessionSQLButton", "", other.FieldName("SQLCredentials"), "2121")
+        Assert.Equal("", Startup(other))
+        Assert.NotNull(other.Document.GetElementById("SQLCredentialsCheckedOutAlert"))
+
         b.PostBack("RemoteSessionSQLButton", "", combo, "-- Use Currently Logged in AD Account --")
         Assert.Equal("openConnection('rsl://sql/?host=t2-sql21%5CINST%2C14330&port=14330&user=&pid=&hid=2121&params=');", Startup(b))
 
@@ -70,12 +82,12 @@ Public Class LaunchTests
 
     <Fact>
     Public Sub ManualLaunchClientAndBrowserFromHostRecord()
-        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, HostType, RemoteConnectionType, RemoteConnectionPortNumber, RemoteConnectionParameters) VALUES (2131, 't2-lin31', 'T2 Linux box', 'Linux', 'SSH', 2222, '-v')",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, HostType, RemoteConnectionType, RemoteConnectionPortNumber, RemoteConnectionParameters) VALUES (2131, 't2-lin31', 'T2 Linux box', 'Linux', 'SSH', 2222, '-v -o a=b&c')",
             "INSERT OR REPLACE INTO Hosts (HostID, HostName, HostType, RemoteConnectionType, RemoteConnectionPortNumber) VALUES (2132, 't2-win32', 'Windows', 'RDP', 3389)")
         Dim b As Browser = New Browser(Host, "t2dave").OpenHost(2131)
 
         b.PostBack("ManualRemoteSessionButton", "")
-        Assert.Equal("OpenManualRemoteSession('HostID=2131&HostName=t2-lin31&RemoteConnectionType=SSH&RemoteConnectionPortNumber=2222&RemoteConnectionParameters=-v&Title=T2+Linux+box&BrowserBased=False&FileTransfer=True');", Startup(b))
+        Assert.Equal("OpenManualRemoteSession('HostID=2131&HostName=t2-lin31&RemoteConnectionType=SSH&RemoteConnectionPortNumber=2222&RemoteConnectionParameters=-v+-o+a%3db%26c&Title=T2+Linux+box&BrowserBased=False&FileTransfer=True');", Startup(b))
 
         b.OpenHost(2132).PostBack("BrowserManualRemoteSessionButton", "")
         Assert.Equal("OpenManualRemoteSession('HostID=2132&HostName=t2-win32&RemoteConnectionType=RDP&RemoteConnectionPortNumber=3389&RemoteConnectionParameters=&Title=&BrowserBased=True&FileTransfer=False');", Startup(b))
@@ -83,13 +95,13 @@ Public Class LaunchTests
 
     <Fact>
     Public Sub ManualSQLLaunchWithInstanceAndPort()
-        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, RemoteConnectionType, RemoteConnectionPortNumber, DatabaseServerType, SQLInstanceName, DatabasePortNumber) VALUES (2141, 't2-sql41', 'T2 DB', 'RDP', 3389, 'SQL Server', 'INST', 14330)",
+        Host.Sql("INSERT OR REPLACE INTO Hosts (HostID, HostName, Title, RemoteConnectionType, RemoteConnectionPortNumber, RemoteConnectionParameters, DatabaseServerType, SQLInstanceName, DatabasePortNumber) VALUES (2141, 't2-sql41', 'T2 DB', 'RDP', 3389, '/v a&b', 'SQL Server', 'INST', 14330)",
             "INSERT OR REPLACE INTO HostCredentials (HostCredentialID, HostID, PasswordID, SQLServer) VALUES (2141, 2141, NULL, 'True')")
         Dim b As Browser = New Browser(Host, "t2dave").OpenHost(2141)
 
         b.PostBack("ManualRemoteSessionSQLButton", "")
 
-        Assert.Equal("OpenManualRemoteSessionSQL('HostID=2141&HostName=t2-sql41%5cINST%2c14330&RemoteConnectionType=RDP&RemoteConnectionPortNumber=3389&RemoteConnectionParameters=&Title=T2+DB');", Startup(b))
+        Assert.Equal("OpenManualRemoteSessionSQL('HostID=2141&HostName=t2-sql41%5cINST%2c14330&RemoteConnectionType=RDP&RemoteConnectionPortNumber=3389&RemoteConnectionParameters=%2fv+a%26b&Title=T2+DB');", Startup(b))
     End Sub
 
     <Fact>

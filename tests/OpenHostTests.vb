@@ -23,9 +23,9 @@ Public Class OpenHostTests
 
     <Fact>
     Public Sub OpenHost_ShowsTheHostRecord()
-        Host.Execute("INSERT INTO SiteLocations (SiteID, SiteLocation) VALUES (1001, 't1 Paris')")
+        Host.Execute("INSERT INTO SiteLocations (SiteID, SiteLocation) VALUES (1001, 't1 <Paris>')")
         AddHost(1001, "t1web", "Title", "R&D web", "HostType", "Windows", "OperatingSystem", "Debian 12", "RemoteConnectionType", "SSH",
-                "RemoteConnectionPortNumber", 2222, "VirtualMachine", "True", "VirtualMachineType", "Hyper-V", "InternalIP", "10.9.0.1",
+                "RemoteConnectionPortNumber", 2222, "VirtualMachine", "True", "VirtualMachineType", "Hyper-V <Gen 2>", "InternalIP", "10.9.0.1",
                 "ExternalIP", "203.0.113.9", "MACAddress", "00:15:5D:09:00:01", "DatabaseServerType", "SQL Server",
                 "SQLInstanceName", "SQLEXPRESS", "DatabasePortNumber", 1433, "SessionRecording", "True",
                 "Notes", "<b>Patch</b> on Tuesdays<script>alert('x')</script>")
@@ -45,7 +45,7 @@ Public Class OpenHostTests
         Assert.Equal("Windows", Text(b, "HostType"))
         Assert.Equal("Debian 12", Text(b, "OperatingSystem"))
         Assert.Equal("Yes", Text(b, "VirtualMachine"))
-        Assert.Equal("Hyper-V", Text(b, "VirtualMachineType"))
+        Assert.Equal("Hyper-V <Gen 2>", Text(b, "VirtualMachineType"))
         Assert.Equal("10.9.0.1", Text(b, "InternalIP"))
         Assert.Equal("203.0.113.9", Text(b, "ExternalIP"))
         Assert.Equal("00:15:5D:09:00:01", Text(b, "MACAddress"))
@@ -65,7 +65,7 @@ Public Class OpenHostTests
         ' A host of another site: its site's name, its own sessions, no recording, the new last node.
         b.OpenHost(1002)
         Assert.Equal("t1paris", Text(b, "TitleLabel"))
-        Assert.Equal("t1 Paris", Text(b, "SiteLocation"))
+        Assert.Equal("t1 <Paris>", Text(b, "SiteLocation"))
         Assert.Equal("Not Applicable", Text(b, "VirtualMachineType"))
         Assert.Equal("1", Text(b, "TotalSessions"))
         Assert.Null(b.Document.GetElementById("RecordingWarning"))
