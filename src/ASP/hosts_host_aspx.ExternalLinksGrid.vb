@@ -8,13 +8,14 @@ Imports Telerik.Web.UI
 Namespace ASP
 
     ' The External Links section: ExternalLinksPanel with RadGrid2, the Add Link button and the
-    ' grid layout actions list. ExternalLinks_Div (host.7) adds them in this order:
-    ' ExternalLinksPanel, literal 249, AddLinkButton, literal 251, GridActions2 (literal 252,
-    ' GridActionsComboBox2, literal 262). The numbering follows the Documents section, whose
-    ' builders 107..165 have the same shape: 219 opens the panel, 220 is RadGrid2's table view,
-    ' 221 its columns, 222..231 the Actions column with RadMenu2 (host.6), 232..240 the LinkID,
-    ' URL and Description columns, 241..246 the grid's settings, 248 closes the panel, 250 is
-    ' the button's text and 253..261 the combo box items.
+    ' grid layout actions list. ExternalLinks_Div (in ExternalLinksDockAndControlTree) adds them
+    ' in this order: ExternalLinksPanel, literal 249, AddLinkButton, literal 251, GridActions2
+    ' (literal 252, GridActionsComboBox2, literal 262). The numbering follows the Documents
+    ' section, whose builders 107..165 have the same shape: 219 opens the panel, 220 is RadGrid2's
+    ' table view, 221 its columns, 222..231 the Actions column with RadMenu2 (in
+    ' HostPropertiesDockAndLinksActionsColumn), 232..240 the LinkID, URL and Description columns,
+    ' 241..246 the grid's settings, 248 closes the panel, 250 is the button's text and 253..261
+    ' the combo box items.
     Partial Public Class hosts_host_aspx
         Inherits Global.hosts_host
 
@@ -152,8 +153,8 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control221(ByVal __ctrl As GridColumnCollection)
-            ' The Actions column with RadMenu2 (built in host.6) comes first, as the Actions column
-            ' does in RadGrid1.
+            ' The Actions column with RadMenu2 (built in HostPropertiesDockAndLinksActionsColumn)
+            ' comes first, as the Actions column does in RadGrid1.
             Dim actionsColumn As GridTemplateColumn = __BuildControl__control222()
             __ctrl.Add(actionsColumn)
             Dim linkIdColumn As GridTemplateColumn = __BuildControl__control232()
@@ -227,8 +228,8 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control249() As LiteralControl
-            ' Opens the div that literal 263 (host.7) closes; it holds the Add Link button and
-            ' the grid layout actions.
+            ' Opens the div that literal 263 (in ExternalLinksDockAndControlTree) closes; it holds
+            ' the Add Link button and the grid layout actions.
             Dim literal As New LiteralControl(vbCrLf & vbCrLf & "                                                <div style=""margin-top: 8px; margin-bottom: 10px;"">" & vbCrLf & "                                                    ")
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 70820, 157, True})
             Return literal
