@@ -19,7 +19,7 @@ Partial Class hosts_host
         Dim LinkedCredentialCount As Integer = 0
         Dim CredentialCount As Integer = 0
         Dim RSLPasswordsDT As New DataTable
-        Dim RDPDetailsFound As String = ""
+        Dim DetailsFound As String = ""
         Dim RemoteConnectionTypeText As String = ""
 
         LinkedCredentialCount = 0
@@ -126,17 +126,17 @@ Partial Class hosts_host
                 ' The tooltip lines are joined with vbCr. Account Type and Description lines are
                 ' added only when those fields are non-empty. For example, TreePath "Infra" with
                 ' list "Servers" starts the tooltip "Path: Infra\Servers".
-                RDPDetailsFound = "Path: " & RSLPasswordRow("TreePath").ToString & "\" & RSLPasswordRow("PasswordList").ToString & vbCr
-                RDPDetailsFound += "Title: " & RSLPasswordRow("Title").ToString
+                DetailsFound = "Path: " & RSLPasswordRow("TreePath").ToString & "\" & RSLPasswordRow("PasswordList").ToString & vbCr
+                DetailsFound += "Title: " & RSLPasswordRow("Title").ToString
 
                 If RSLPasswordRow("AccountType").ToString <> "" Then
-                    RDPDetailsFound += vbCr & "Account Type: " & RSLPasswordRow("AccountType").ToString
+                    DetailsFound += vbCr & "Account Type: " & RSLPasswordRow("AccountType").ToString
                 End If
                 If RSLPasswordRow("PasswordDescription").ToString <> "" Then
-                    RDPDetailsFound += vbCr & "Description: " & RSLPasswordRow("PasswordDescription").ToString
+                    DetailsFound += vbCr & "Description: " & RSLPasswordRow("PasswordDescription").ToString
                 End If
 
-                credentialItem.ToolTip = RDPDetailsFound
+                credentialItem.ToolTip = DetailsFound
 
                 ' An empty ImageFileName falls back to the generic key icon. Otherwise the file is
                 ' served from /images/LookupImages/.

@@ -28,30 +28,30 @@ Partial Class hosts_host
                 ' The checks below run in order and each one overwrites the tooltip. When several
                 ' apply, the last matching message is the one shown.
                 If Session("HostDocLinkPermissions") = "False" Then
-                    CType(menu.FindItemByText("Edit Properties"), ControlItem).Enabled = False
-                    CType(menu.FindItemByText("Delete"), ControlItem).Enabled = False
-                    CType(menu.FindItemByText("Edit Properties"), WebControl).ToolTip = "You do not have the appropriate permissions to this Folder for this feature."
-                    CType(menu.FindItemByText("Delete"), WebControl).ToolTip = "You do not have the appropriate permissions to this Folder for this feature."
+                    menu.FindItemByText("Edit Properties").Enabled = False
+                    menu.FindItemByText("Delete").Enabled = False
+                    menu.FindItemByText("Edit Properties").ToolTip = "You do not have the appropriate permissions to this Folder for this feature."
+                    menu.FindItemByText("Delete").ToolTip = "You do not have the appropriate permissions to this Folder for this feature."
                 End If
 
                 If Session("RemoteSiteLicensesExpired") = "True" And Session("SiteID") <> "0" Then
-                    CType(menu.FindItemByText("Edit Properties"), ControlItem).Enabled = False
-                    CType(menu.FindItemByText("Delete"), ControlItem).Enabled = False
-                    CType(menu.FindItemByText("Edit Properties"), WebControl).ToolTip = "Your license subscription for this feature has expired."
-                    CType(menu.FindItemByText("Delete"), WebControl).ToolTip = "Your license subscription for this feature has expired."
+                    menu.FindItemByText("Edit Properties").Enabled = False
+                    menu.FindItemByText("Delete").Enabled = False
+                    menu.FindItemByText("Edit Properties").ToolTip = "Your license subscription for this feature has expired."
+                    menu.FindItemByText("Delete").ToolTip = "Your license subscription for this feature has expired."
                 End If
 
                 If Session("ImpersonatingUser") = "True" Then
-                    CType(menu.FindItemByText("Edit Properties"), ControlItem).Enabled = False
-                    CType(menu.FindItemByText("Delete"), ControlItem).Enabled = False
-                    CType(menu.FindItemByText("Edit Properties"), WebControl).ToolTip = "You cannot use this feature when impersonating another user's account."
-                    CType(menu.FindItemByText("Delete"), WebControl).ToolTip = "You cannot use this feature when impersonating another user's account."
+                    menu.FindItemByText("Edit Properties").Enabled = False
+                    menu.FindItemByText("Delete").Enabled = False
+                    menu.FindItemByText("Edit Properties").ToolTip = "You cannot use this feature when impersonating another user's account."
+                    menu.FindItemByText("Delete").ToolTip = "You cannot use this feature when impersonating another user's account."
                 End If
 
                 'If this server is a Passive Node, then don't allow this feature to occur on it
                 If Session("PassiveNode") = True Then
-                    CType(menu.FindItemByText("Edit Properties"), ControlItem).Enabled = False
-                    CType(menu.FindItemByText("Delete"), ControlItem).Enabled = False
+                    menu.FindItemByText("Edit Properties").Enabled = False
+                    menu.FindItemByText("Delete").Enabled = False
                 End If
 
             End If
@@ -82,7 +82,7 @@ Partial Class hosts_host
             Session("DocumentType") = "Folder"
 
             Dim startscript As String = "openInNewTab();"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseWindow", startscript.ToString(), True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseWindow", startscript, True)
 
         End If
 
@@ -127,8 +127,8 @@ Partial Class hosts_host
                 ' sent to the browser as is. Every other type is written unchanged.
                 ' Encoding.Default is the server's ANSI code page.
                 If IsHTMLFile Then
-                    Dim html As New Ganss.XSS.HtmlSanitizer
-                    Response.BinaryWrite(System.Text.Encoding.Default.GetBytes(html.Sanitize(CType(row("DocumentContent"), String))))
+                    Dim sanitizer As New Ganss.XSS.HtmlSanitizer
+                    Response.BinaryWrite(System.Text.Encoding.Default.GetBytes(sanitizer.Sanitize(CType(row("DocumentContent"), String))))
                 Else
                     Response.BinaryWrite(System.Text.Encoding.Default.GetBytes(row("DocumentContent")))
                 End If
@@ -201,7 +201,7 @@ Partial Class hosts_host
         GridActionsComboBox.SelectedValue = "Grid Layout Actions..."
 
         Dim startscript As String = "displayPopupMessage('Grid Settings Successfully Saved.');"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", startscript.ToString(), True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", startscript, True)
 
     End Sub
 
@@ -234,7 +234,7 @@ Partial Class hosts_host
         GridActionsComboBox2.SelectedValue = "Grid Layout Actions..."
 
         Dim startscript As String = "displayPopupMessage('Grid Settings Successfully Saved.');"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", startscript.ToString(), True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", startscript, True)
 
     End Sub
 
@@ -319,7 +319,7 @@ Partial Class hosts_host
         ' Make sure that they have actually selected a password, from the Dropdown list. Otherwise throw an error message
         If Credentials.SelectedValue = "0" Then
             Dim startscript As String = "myError('Please first select the credential you would like to authenticate with.');"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript.ToString(), True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript, True)
 
         Else
             Dim HostsTable As New DataTable
@@ -396,7 +396,7 @@ Partial Class hosts_host
                 If row("ProvideAccessReason").ToString = "True" And Reason.Text = "" Then
 
                     Dim startscript As String = "highlightReason();"
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript, True)
 
                 Else
 
@@ -442,12 +442,12 @@ Partial Class hosts_host
                         Else
                             sessionScript = "openRSLTab('" + QueryString_Token + "', '" + QueryString_Expiry + "', '" + HttpUtility.JavaScriptStringEncode(Remote_ConnectionType) + "', '" + HttpUtility.JavaScriptStringEncode(ScreenName) + "', '" & Session("KeySleep") & "','" & Session("SessionRecordingID") & "','" & Macintosh & "');"
                         End If
-                        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", sessionScript.ToString(), True)
+                        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", sessionScript, True)
 
                     Else
                         ' A desktop session passes only the encoded launch URL to the page script.
                         Dim startscript As String = "openConnection('" + HttpUtility.JavaScriptStringEncode(LaunchURL) + "');"
-                        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript.ToString(), True)
+                        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript, True)
                     End If
                 End If
 

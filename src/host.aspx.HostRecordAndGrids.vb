@@ -167,11 +167,11 @@ Partial Class hosts_host
             ' Get Format for Modified Column 
             Dim gridBoundColumn As Telerik.Web.UI.GridBoundColumn = DirectCast(RadGrid1.Columns.FindByUniqueName("Modified"), Telerik.Web.UI.GridBoundColumn)
             If Session("UserCultureInfo").ToString() <> "" Then
-                Dim CultureInfo As DateTimeFormatInfo = New CultureInfo(Session("UserCultureInfo").ToString(), False).DateTimeFormat
-                gridBoundColumn.DataFormatString = "{0:" & CultureInfo.ShortDatePattern & " " & CultureInfo.LongTimePattern & "}"
+                Dim DateTimeFormat As DateTimeFormatInfo = New CultureInfo(Session("UserCultureInfo").ToString(), False).DateTimeFormat
+                gridBoundColumn.DataFormatString = "{0:" & DateTimeFormat.ShortDatePattern & " " & DateTimeFormat.LongTimePattern & "}"
             Else
-                Dim CultureInfo As DateTimeFormatInfo = New CultureInfo(Session("CultureInfo").ToString(), False).DateTimeFormat
-                gridBoundColumn.DataFormatString = "{0:" & CultureInfo.ShortDatePattern & " " & CultureInfo.LongTimePattern & "}"
+                Dim DateTimeFormat As DateTimeFormatInfo = New CultureInfo(Session("CultureInfo").ToString(), False).DateTimeFormat
+                gridBoundColumn.DataFormatString = "{0:" & DateTimeFormat.ShortDatePattern & " " & DateTimeFormat.LongTimePattern & "}"
             End If
 
         Catch ex As Exception
@@ -256,13 +256,13 @@ Partial Class hosts_host
                 Session("DocumentID") = ValueArray(0)
                 Session("LinkID") = ""
                 Dim NavigateURL As String = "/hosts/documents/editdocument.aspx?DocumentType=Host"
-                Dim strHeight As Integer = 410
-                Dim strWidth As Integer = 600
+                Dim WindowHeight As Integer = 410
+                Dim WindowWidth As Integer = 600
                 Dim scriptString As New System.Text.StringBuilder()
                 scriptString.Append("top.openMyRadWindow('")
                 scriptString.Append(NavigateURL)
-                scriptString.Append("', " & strWidth.ToString & ", ")
-                scriptString.Append(strHeight.ToString)
+                scriptString.Append("', " & WindowWidth.ToString & ", ")
+                scriptString.Append(WindowHeight.ToString)
                 scriptString.Append(");")
                 ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString.ToString(), True)
 
@@ -286,13 +286,13 @@ Partial Class hosts_host
             Case "Edit Properties"
                 Session("ExternalLinkID") = ValueArray(0)
                 Dim NavigateURL As String = "/hosts/externallinks/edithostlink.aspx"
-                Dim strHeight As Integer = 410
-                Dim strWidth As Integer = 600
+                Dim WindowHeight As Integer = 410
+                Dim WindowWidth As Integer = 600
                 Dim scriptString As New System.Text.StringBuilder()
                 scriptString.Append("top.openMyRadWindow('")
                 scriptString.Append(NavigateURL)
-                scriptString.Append("', " & strWidth.ToString & ", ")
-                scriptString.Append(strHeight.ToString)
+                scriptString.Append("', " & WindowWidth.ToString & ", ")
+                scriptString.Append(WindowHeight.ToString)
                 scriptString.Append(");")
                 ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString.ToString(), True)
 

@@ -22,16 +22,17 @@ Partial Public Class hosts_host
         Dim HostName As String = ""
         Dim HostType As String = ""
         Dim OperatingSystem As String = ""
-        Dim RemoteConnectionPortNumber, RemoteConnectionType As String : RemoteConnectionType = "" : RemoteConnectionPortNumber = ""
+        Dim RemoteConnectionPortNumber As String = ""
+        Dim RemoteConnectionType As String = ""
         Dim RemoteConnectionParameters As String = ""
-        Dim LaunchURL = "" : LaunchURL = ""
-        Dim DatabasePortNumber As Integer = 0
+        Dim LaunchURL As String = ""
+        Dim HostCount As Integer = 0
 
         ' "0" is the placeholder item of the SQL credential list, so the method stops before any
         ' query, checkout or audit.
         If SQLCredentials.SelectedValue = "0" Then
-            Dim openWindow = "myError('Please first select the credential you would like to authenticate with.');"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", openWindow.ToString(), True)
+            Dim startscript As String = "myError('Please first select the credential you would like to authenticate with.');"
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript, True)
             Exit Sub
         End If
 
@@ -45,7 +46,7 @@ Partial Public Class hosts_host
             queryTable = Passwordstate.RemoteSessionCredential.QueryLocalAccountCredentialsForHost(HostID, False, False, PasswordID, True)
         End If
 
-        DatabasePortNumber = queryTable.Rows.Count()
+        HostCount = queryTable.Rows.Count()
 
         For Each sqlCredentialRow As DataRow In queryTable.Rows
 
@@ -100,11 +101,11 @@ Partial Public Class hosts_host
             ' is audited or launched, and the user must submit again.
             If sqlCredentialRow("ProvideAccessReason").ToString = "True" And Reason.Text = "" Then
 
-                Dim openWindow = String.Concat("highlightReason();")
+                Dim startscript As String = "highlightReason();"
                 ' Every startup script here shares the key "OpenWindow" and the page type, and
                 ' ASP.NET emits only the first registration of a key per request, so only the
                 ' first row's script reaches the browser.
-                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", openWindow.ToString(), True)
+                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript, True)
 
             Else
 
@@ -115,8 +116,8 @@ Partial Public Class hosts_host
 
                 ' JavaScriptStringEncode escapes quotes and backslashes so the URL cannot end the
                 ' single-quoted script literal early.
-                Dim openWindow = "openConnection('" & HttpUtility.JavaScriptStringEncode(LaunchURL) & "');"
-                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", openWindow.ToString(), True)
+                Dim startscript As String = "openConnection('" & HttpUtility.JavaScriptStringEncode(LaunchURL) & "');"
+                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript, True)
 
             End If
 
@@ -144,7 +145,8 @@ Partial Public Class hosts_host
         Dim HostTitle As String = ""
         Dim HostType As String = ""
         Dim OperatingSystem As String = ""
-        Dim RemoteConnectionPortNumber, RemoteConnectionType As String : RemoteConnectionType = "" : RemoteConnectionPortNumber = ""
+        Dim RemoteConnectionPortNumber As String = ""
+        Dim RemoteConnectionType As String = ""
         Dim RemoteConnectionParameters As String = ""
         Dim fileTransfer As Boolean = False
 
@@ -157,16 +159,16 @@ Partial Public Class hosts_host
             HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " + System.Reflection.MethodBase.GetCurrentMethod().Name.ToString
             Response.Redirect("/error/recordnotfound.aspx", False)
         Else
-            For Each childRow As DataRow In queryTable.Rows
+            For Each hostRow As DataRow In queryTable.Rows
 
                 HostID = Session("HostID")
-                HostName = childRow("HostName").ToString
-                HostTitle = childRow("Title").ToString
-                HostType = childRow("HostType").ToString
-                OperatingSystem = childRow("OperatingSystem").ToString
-                RemoteConnectionType = childRow("RemoteConnectionType").ToString
-                RemoteConnectionPortNumber = childRow("RemoteConnectionPortNumber").ToString
-                RemoteConnectionParameters = childRow("RemoteConnectionParameters").ToString
+                HostName = hostRow("HostName").ToString
+                HostTitle = hostRow("Title").ToString
+                HostType = hostRow("HostType").ToString
+                OperatingSystem = hostRow("OperatingSystem").ToString
+                RemoteConnectionType = hostRow("RemoteConnectionType").ToString
+                RemoteConnectionPortNumber = hostRow("RemoteConnectionPortNumber").ToString
+                RemoteConnectionParameters = hostRow("RemoteConnectionParameters").ToString
 
                 ' Only Linux and Unix hosts set the file transfer flag. With several rows, the
                 ' values from the last row are the ones used.
@@ -181,9 +183,9 @@ Partial Public Class hosts_host
         ' HostName, the parameters and Title are URL-encoded here. The whole query string is then
         ' escaped again for the JavaScript literal.
         Dim url As String = "HostID=" & HostID & "&HostName=" & HttpContext.Current.Server.UrlEncode(HostName) & "&RemoteConnectionType=" & RemoteConnectionType & "&RemoteConnectionPortNumber=" & RemoteConnectionPortNumber & "&RemoteConnectionParameters=" & HttpContext.Current.Server.UrlEncode(RemoteConnectionParameters) & "&Title=" & HttpContext.Current.Server.UrlEncode(HostTitle) & "&BrowserBased=" & BrowserBased.ToString & "&FileTransfer=" & fileTransfer
-        Dim openWindow = "OpenManualRemoteSession('" & HttpUtility.JavaScriptStringEncode(url) & "');"
+        Dim startscript As String = "OpenManualRemoteSession('" & HttpUtility.JavaScriptStringEncode(url) & "');"
 
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", openWindow.ToString(), True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript, True)
 
     End Sub
 
@@ -196,11 +198,14 @@ Partial Public Class hosts_host
         Dim HostID As String = Session("HostID")
         Dim HostName As String = ""
         Dim HostTitle As String = ""
-        Dim HostType, OperatingSystem As String : HostType = "" : OperatingSystem = ""
-        Dim RemoteConnectionType, RemoteConnectionPortNumber As String : RemoteConnectionType = "" : RemoteConnectionPortNumber = ""
+        Dim HostType As String = ""
+        Dim OperatingSystem As String = ""
+        Dim RemoteConnectionType As String = ""
+        Dim RemoteConnectionPortNumber As String = ""
         Dim RemoteConnectionParameters As String = ""
         Dim SQLServer As Boolean = False
-        Dim SQLInstanceName, DatabasePortNumber As String : SQLInstanceName = "" : DatabasePortNumber = ""
+        Dim SQLInstanceName As String = ""
+        Dim DatabasePortNumber As String = ""
 
         Dim queryTable = New DataTable
         queryTable = Passwordstate.Host.QueryHosts(Session("HostID"), "", "", "", "", "False", "")
@@ -209,25 +214,25 @@ Partial Public Class hosts_host
             HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " + System.Reflection.MethodBase.GetCurrentMethod().Name.ToString
             Response.Redirect("/error/recordnotfound.aspx", False)
         Else
-            For Each childRow As DataRow In queryTable.Rows
+            For Each hostRow As DataRow In queryTable.Rows
 
                 HostID = Session("HostID")
-                HostName = childRow("HostName").ToString
-                HostTitle = childRow("Title").ToString
-                HostType = childRow("HostType").ToString
-                OperatingSystem = childRow("OperatingSystem").ToString
-                RemoteConnectionType = childRow("RemoteConnectionType").ToString
-                RemoteConnectionPortNumber = childRow("RemoteConnectionPortNumber").ToString
-                RemoteConnectionParameters = childRow("RemoteConnectionParameters").ToString
+                HostName = hostRow("HostName").ToString
+                HostTitle = hostRow("Title").ToString
+                HostType = hostRow("HostType").ToString
+                OperatingSystem = hostRow("OperatingSystem").ToString
+                RemoteConnectionType = hostRow("RemoteConnectionType").ToString
+                RemoteConnectionPortNumber = hostRow("RemoteConnectionPortNumber").ToString
+                RemoteConnectionParameters = hostRow("RemoteConnectionParameters").ToString
 
-                If childRow("DatabaseServerType").ToString = "SQL Server" Then
+                If hostRow("DatabaseServerType").ToString = "SQL Server" Then
                     SQLServer = True
                 Else
                     SQLServer = False
                 End If
 
-                SQLInstanceName = childRow("SQLInstanceName").ToString
-                DatabasePortNumber = childRow("DatabasePortNumber").ToString
+                SQLInstanceName = hostRow("SQLInstanceName").ToString
+                DatabasePortNumber = hostRow("DatabasePortNumber").ToString
 
                 ' This builds the SQL Server data source form, with the instance before the port.
                 ' For example, "db01" with instance "SQLEXPRESS" and port 1433 gives
@@ -246,9 +251,9 @@ Partial Public Class hosts_host
         ' HostName is URL-encoded after the instance and port are appended, so "\" and "," become
         ' %5C and %2C in the query string.
         Dim url As String = "HostID=" & HostID & "&HostName=" & HttpContext.Current.Server.UrlEncode(HostName) & "&RemoteConnectionType=" & RemoteConnectionType & "&RemoteConnectionPortNumber=" & RemoteConnectionPortNumber & "&RemoteConnectionParameters=" & HttpContext.Current.Server.UrlEncode(RemoteConnectionParameters) & "&Title=" & HttpContext.Current.Server.UrlEncode(HostTitle)
-        Dim openWindow = "OpenManualRemoteSessionSQL('" & HttpUtility.JavaScriptStringEncode(url) & "');"
+        Dim startscript As String = "OpenManualRemoteSessionSQL('" & HttpUtility.JavaScriptStringEncode(url) & "');"
 
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", openWindow.ToString(), True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", startscript, True)
 
 
     End Sub

@@ -86,23 +86,12 @@ Partial Class hosts_host
 
 
             ' now check if we need to hide any controls
-            Dim LaunchImageSrc As String
-            Dim RemoteSessionButton_Enabled As String
-            Dim ManualRemoteSessionButton_Enabled As String
-            Dim RemoteSessionSQLButton_Enabled As String
-            Dim ManualRemoteSessionSQLButton_Enabled As String
-            Dim BrowserRemoteSessionButton_Enabled As String
-            Dim BrowserManualRemoteSessionButton_Enabled As String
+            Dim RemoteConnectionTypeText As String
 
-            LaunchImageSrc = Session("RemoteConnectionType")
+            RemoteConnectionTypeText = Session("RemoteConnectionType")
 
-            RemoteSessionButton_Enabled = RemoteSessionButton.Enabled.ToString
-            ManualRemoteSessionButton_Enabled = ManualRemoteSessionButton.Enabled.ToString
-            RemoteSessionSQLButton_Enabled = RemoteSessionSQLButton.Enabled.ToString
-            ManualRemoteSessionSQLButton_Enabled = ManualRemoteSessionSQLButton.Enabled.ToString
-
-            If RemoteSessionButton_Enabled = "False" Then
-                Select Case LaunchImageSrc
+            If RemoteSessionButton.Enabled = False Then
+                Select Case RemoteConnectionTypeText
                     Case Is = "RDP"
                         LaunchImage.Src = "/images/rsl_rdp_bw.png"
                     Case Is = "SSH"
@@ -116,30 +105,27 @@ Partial Class hosts_host
                 End Select
             End If
 
-            If ManualRemoteSessionButton_Enabled = "False" Then
+            If ManualRemoteSessionButton.Enabled = False Then
                 ManualLaunchImage.Src = "/images/rsl_manual_bw.png"
             End If
 
-            If RemoteSessionSQLButton_Enabled = "False" Then
+            If RemoteSessionSQLButton.Enabled = False Then
                 SQLLaunchImage.Src = "/images/rsl_sql_bw.png"
             End If
 
-            If ManualRemoteSessionSQLButton_Enabled = "False" Then
+            If ManualRemoteSessionSQLButton.Enabled = False Then
                 SQLManualLaunchImage.Src = "/images/rsl_sql_bw.png"
             End If
 
-            BrowserRemoteSessionButton_Enabled = BrowserRemoteSessionButton.Enabled.ToString
-            BrowserManualRemoteSessionButton_Enabled = BrowserManualRemoteSessionButton.Enabled.ToString
-
-            If BrowserRemoteSessionButton_Enabled = "False" Then
-                Select Case LaunchImageSrc
+            If BrowserRemoteSessionButton.Enabled = False Then
+                Select Case RemoteConnectionTypeText
                     Case Is = "RDP"
                         BrowserLaunchImage.Src = "/images/rsl_rdp_bw.png"
                     Case Is = "SSH"
                         BrowserLaunchImage.Src = "/images/rsl_putty_bw.png"
                 End Select
 
-                If BrowserManualRemoteSessionButton_Enabled = "False" Then
+                If BrowserManualRemoteSessionButton.Enabled = False Then
                     BrowserManualLaunchImage.Src = "/images/rsl_manual_bw.png"
                 End If
             End If
