@@ -10,14 +10,13 @@ Namespace ASP
         Private Function __BuildControl__control101() As System.Web.UI.LiteralControl
             Dim result As System.Web.UI.LiteralControl
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                " & vbCrLf & "                                <br /><br />" & vbCrLf & vbCrLf & "                                ")
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 29768
             traceData(3) = 116
             traceData(4) = True
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -27,14 +26,13 @@ Namespace ASP
             Dim result As System.Web.UI.LiteralControl
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                            ")
             ctrl.TemplateControl = Me
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 30451
             traceData(3) = 46
             traceData(4) = True
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -45,14 +43,13 @@ Namespace ASP
             ' This literal opens two header divs that the literal after Image2 closes. The image
             ' sits inside the header, so these three must stay in this order.
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                                <div class=""homePageTitle"" style=""height: 32px;"">" & vbCrLf & "                                                    <div class=""HomePageHeader"" style=""height: 27px !important; padding-top: 5px;"">" & vbCrLf & "                                                    ")
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 30567
             traceData(3) = 286
             traceData(4) = True
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -68,14 +65,13 @@ Namespace ASP
             ctrl.ImageUrl = "~/images/black-copy-16.png"
             ctrl.ImageAlign = System.Web.UI.WebControls.ImageAlign.Baseline
             CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "padding-left: 3px;")
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 30853
             traceData(3) = 127
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -85,14 +81,13 @@ Namespace ASP
             Dim result As System.Web.UI.LiteralControl
             ' This literal closes the two header divs opened before Image2.
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl("&nbsp;Documents" & vbCrLf & "                                                    </div>" & vbCrLf & "                                                </div>" & vbCrLf & vbCrLf & "                                            ")
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 30980
             traceData(3) = 179
             traceData(4) = True
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -101,14 +96,13 @@ Namespace ASP
         Private Function __BuildControl__control107() As System.Web.UI.LiteralControl
             Dim result As System.Web.UI.LiteralControl
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & vbCrLf & "                                                 ")
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 31216
             traceData(3) = 53
             traceData(4) = True
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -118,14 +112,13 @@ Namespace ASP
             Dim result As System.Web.UI.LiteralControl
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                                                    ")
             ctrl.TemplateControl = Me
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 32103
             traceData(3) = 70
             traceData(4) = True
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -139,14 +132,13 @@ Namespace ASP
             ctrl.Text = "Delete"
             ctrl.ImageUrl = "~/images/black-delete-16.png"
             CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "cursor: pointer;")
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 33197
             traceData(3) = 130
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -160,14 +152,13 @@ Namespace ASP
             ctrl.Text = "Download Document"
             ctrl.ImageUrl = "~/images/black-download-16.png"
             CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "cursor: pointer;")
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 33413
             traceData(3) = 143
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -181,14 +172,13 @@ Namespace ASP
             ctrl.Text = "Edit Properties"
             ctrl.ImageUrl = "~/images/black-edit-16.png"
             CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "cursor: pointer;")
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 33642
             traceData(3) = 137
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -202,14 +192,13 @@ Namespace ASP
             ctrl.Text = "Upload Updated Document"
             ctrl.ImageUrl = "~/images/black-upload-16.png"
             CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "cursor: pointer;")
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 33949
             traceData(3) = 147
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -246,14 +235,13 @@ Namespace ASP
             ctrl.ExpandedImageUrl = "~/images/action3_expanded.png"
             ctrl.Value = "RootMenu"
             Me.__BuildControl__control116(ctrl.Items)
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 32732
             traceData(3) = 1554
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -292,14 +280,13 @@ Namespace ASP
             ' Child item clicks reach RadMenu1_ItemClick after the browser has run
             ' onGridMenuClicked.
             AddHandler ctrl.ItemClick, AddressOf Me.RadMenu1_ItemClick
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 32173
             traceData(3) = 2283
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -309,14 +296,13 @@ Namespace ASP
             Dim result As System.Web.UI.LiteralControl
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                                                ")
             ctrl.TemplateControl = Me
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 34456
             traceData(3) = 66
             traceData(4) = True
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -367,14 +353,13 @@ Namespace ASP
             Dim ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(1, 1)
             ctrl.TemplateControl = Me
             AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control124
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 35156
             traceData(3) = 23
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -443,14 +428,13 @@ Namespace ASP
             Dim result As System.Web.UI.LiteralControl
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                                                ")
             ctrl.TemplateControl = Me
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 35735
             traceData(3) = 66
             traceData(4) = True
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -467,14 +451,13 @@ Namespace ASP
             borderTarget.BorderWidth = imageBorder
             CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "margin-bottom: -1px; width: 14px; height: 14px;")
             AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control129
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 35801
             traceData(3) = 212
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -497,14 +480,13 @@ Namespace ASP
             Dim result As System.Web.UI.LiteralControl
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                                                ")
             ctrl.TemplateControl = Me
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 36013
             traceData(3) = 66
             traceData(4) = True
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -514,14 +496,13 @@ Namespace ASP
             Dim result As System.Web.UI.DataBoundLiteralControl
             Dim ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(1, 1)
             AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control132
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 36257
             traceData(3) = 50
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -550,14 +531,13 @@ Namespace ASP
             Dim parser As System.Web.UI.IParserAccessor = ctrl
             parser.AddParsedSubObject(nameLiteral)
             AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control131
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 36079
             traceData(3) = 245
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -576,14 +556,13 @@ Namespace ASP
             Dim result As System.Web.UI.LiteralControl
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                        " & vbCrLf & "                                                                ")
             ctrl.TemplateControl = Me
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 36324
             traceData(3) = 108
             traceData(4) = True
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function
@@ -639,14 +618,13 @@ Namespace ASP
             ctrl.SetStaticString(0, vbCrLf & "                                                                    ")
             ctrl.SetStaticString(1, vbCrLf & "                                                                ")
             AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control136
-            Dim inspector As hosts_host_aspx = Me
             Dim traceData As Object() = New Object(4) {}
             traceData(0) = ctrl
             traceData(1) = Nothing
             traceData(2) = 36964
             traceData(3) = 255
             traceData(4) = False
-            inspector.__PageInspector_SetTraceData(traceData)
+            Me.__PageInspector_SetTraceData(traceData)
             result = ctrl
             Return result
         End Function

@@ -726,8 +726,8 @@ Partial Public Class hosts_host_aspx
         __ctrl = New Global.Telerik.Web.UI.RadMenuItem
         
         __ctrl.ApplyStyleSheetSkin(Me)
-        __ctrl.GroupSettings.OffsetY = CType(2,Integer)
-        __ctrl.GroupSettings.OffsetX = CType(1,Integer)
+        __ctrl.GroupSettings.OffsetY = 2
+        __ctrl.GroupSettings.OffsetX = 1
         __ctrl.PostBack = false
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("Style", "height: 18px; margin-top: -2px; cursor: pointer;")
         __ctrl.ImageUrl = "~/images/action3.png"

@@ -44,8 +44,7 @@ Namespace ASP
         ''' </summary>
         Protected Overrides ReadOnly Property SupportAutoEvents As Boolean
             Get
-                Dim result As Boolean = False
-                Return result
+                Return False
             End Get
         End Property
 
