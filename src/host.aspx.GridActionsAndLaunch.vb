@@ -358,7 +358,7 @@ Partial Class hosts_host
 
                 If SQLServerCredentials.Visible = True Then
                     'If this password is an SQL one, then make sure we check the account name of the password
-                    Passwordstate.Password.QueryPasswordCheckeSettings(PasswordID, False)
+                    Passwordstate.Password.QueryPasswordCheckOutSettings(PasswordID, False)
                 End If
 
                 ' Check the password out to the user, so no one else can use it

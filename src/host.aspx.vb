@@ -366,7 +366,7 @@ Partial Class hosts_host
         End If
 
         ' get the password details
-        Password.QueryPasswordCheckeSettings(PasswordIDCredential, False)
+        Password.QueryPasswordCheckOutSettings(PasswordIDCredential, False)
 
         ' now check if a Password is checked out or not
         If Session("RequiresCheckOut") = "True" Then
@@ -412,7 +412,7 @@ Partial Class hosts_host
         End If
 
         ' get the password details
-        Password.QueryPasswordCheckeSettings(PasswordIDCredential, True)
+        Password.QueryPasswordCheckOutSettings(PasswordIDCredential, True)
 
         ' now check if a Password is checked out or not
         If Session("SQLRequiresCheckOut") = "True" Then

@@ -10,7 +10,7 @@ Namespace Passwordstate
         ''' PasswordListID, CheckInHour, CheckInMin (the list's check-out length) and LinkID; with
         ''' SQLCredential True the same names prefixed "SQL".
         ''' </summary>
-        Public Shared Sub QueryPasswordCheckeSettings(PasswordID As String, SQLCredential As Boolean)
+        Public Shared Sub QueryPasswordCheckOutSettings(PasswordID As String, SQLCredential As Boolean)
             Dim session As SessionState.HttpSessionState = HttpContext.Current.Session
             Dim prefix As String = If(SQLCredential, "SQL", "")
             Dim table As DataTable = Db.Query(
