@@ -32,11 +32,12 @@ Public Class HostFixture
         Using client As New HttpClient()
             For i As Integer = 1 To 240
                 Try
-                    client.GetAsync(BaseUrl & "/signin.aspx").Result.Dispose()
-                    Exit For
+                    Using response As HttpResponseMessage = client.GetAsync(BaseUrl & "/signin.aspx").Result
+                        If response.IsSuccessStatusCode Then Exit For
+                    End Using
                 Catch
-                    Threading.Thread.Sleep(500)
                 End Try
+                Threading.Thread.Sleep(500)
             Next
         End Using
     End Sub
